@@ -26,3 +26,11 @@ Public Enum SyncLyricTimeFormat As Short
     MPEGFRAMES = 1
     MILLISEKUNDEN = 2
 End Enum
+
+Public Enum StateEnum
+    Idle = 0
+    Adding = 1
+    Previewing = 2
+    Renaming = 3
+    Cancelling = 4
+End Enum

@@ -5,13 +5,6 @@ Partial Public Class FormRenamer
 
     ' Declarations
 
-    Public Enum StateEnum
-        Idle = 0
-        Adding = 1
-        Previewing = 2
-        Renaming = 3
-        Cancelling = 4
-    End Enum
 
 #End Region
 

@@ -199,6 +199,57 @@ Public Class Start
     End Sub
 
     ''' <summary>
+    ''' Reads back what SaveSizes wrote, in the same line order, and applies it to the window. A
+    ''' missing or bad file leaves the designer's values. Either way the shared normal bounds then
+    ''' hold the window's own, so SaveSizes never writes an empty size for a window never moved.
+    ''' </summary>
+    Public Sub LoadSizes(ByVal TheForm As WhichForm)
+        Dim LoadFrom As String
+        LoadFrom = CStr(IIf(TheForm = WhichForm.FormEditor, "Editor", "Renamer"))
+
+        Dim TheSettingsSize As String = IO.Path.Combine(Application.StartupPath, "Settings\" & LoadFrom & "S.txt")
+        Dim TheWindow As Form
+        Dim TheGrid As DataGridView
+        Dim TheColumns() As String
+        If TheForm = WhichForm.FormRenamer Then
+            TheWindow = FormRenamer
+            TheGrid = FormRenamer.Lista
+            TheColumns = {"Folder", "Filename", "Extension", "NewFilename", "NewExtension"}
+        Else
+            TheWindow = FormEditor
+            TheGrid = FormEditor.Lista
+            TheColumns = {"FilenameAndExtension", "Artist", "SongTitle", "Album", "Year", "Genre", "Comment", "Track", "TotalTracks", "Folder"}
+        End If
+
+        Try
+            ' Everything is parsed before anything is applied, so a bad file changes nothing.
+            Dim Lines() As String = IO.File.ReadAllLines(TheSettingsSize)
+            Dim SizeParts() As String = Lines(0).Split(";"c)
+            Dim LocationParts() As String = Lines(1).Split(";"c)
+            Dim NewSize As New Size(CInt(SizeParts(0)), CInt(SizeParts(1)))
+            Dim NewLocation As New Point(CInt(LocationParts(0)), CInt(LocationParts(1)))
+            Dim Widths(TheColumns.Length - 1) As Integer
+            For i As Integer = 0 To TheColumns.Length - 1
+                Widths(i) = CInt(Lines(2 + i))
+            Next
+            Dim NewState As FormWindowState = CType(CInt(Lines(2 + TheColumns.Length)), FormWindowState)
+
+            TheWindow.StartPosition = FormStartPosition.Manual
+            TheWindow.Size = NewSize
+            TheWindow.Location = NewLocation
+            For i As Integer = 0 To TheColumns.Length - 1
+                TheGrid.Columns.Item(TheColumns(i)).Width = Widths(i)
+            Next
+            ' The normal bounds are taken before the state may maximize the window.
+            UpdateWindowState(TheForm)
+            TheWindow.WindowState = NewState
+        Catch ex As Exception
+
+        End Try
+        UpdateWindowState(TheForm)
+    End Sub
+
+    ''' <summary>
     ''' Writes one option per line to Settings\Renamer.txt or Settings\Editor.txt. Values are
     ''' positional, so LoadSettings must read them in exactly this order.
     ''' </summary>

@@ -1,0 +1,185 @@
+Partial Public Class FormEditor
+    Inherits System.Windows.Forms.Form
+
+#Region "commons Processing"
+
+    ''' <summary>
+    ''' Copies the rows to work on into Start.AGFiles, then starts the worker thread. Grid columns:
+    ''' 0 status, 1 file name, 2 to 7 artist, title, album, year, genre and comment, 8 track, 9
+    ''' total tracks, 10 folder.
+    ''' </summary>
+    Private Sub StartProcessing(WhichProcess As Start.AudioGenieSate)
+        Dim i As Int32 = 0
+        Dim TheRows As ICollection
+
+        If CheckBox_CaseSelection.Checked Then
+            TheRows = Lista.SelectedRows
+        Else
+            TheRows = Lista.Rows
+        End If
+
+        ' Leaves early when there is nothing to process, before the buttons, grid or cursor are
+        ' changed, so the form stays usable.
+        If TheRows.Count <= 0 Then Exit Sub
+
+        If Me.Cursor <> Cursors.AppStarting Then Me.Cursor = Cursors.AppStarting
+
+        ' Clears any stop request left over from an earlier run, so it cannot cancel this one.
+        Start.Canceller = False
+        ' Buttons and grid stay disabled until Timer1_Tick sees a finished state.
+        ChangeButtonState(False, Buttons.AllButtons, False)
+
+        Start.AGStartingTime = My.Computer.Clock.TickCount
+        ProgressBar_Status.Value = 0
+        Start.AGTotalNumbOfFiles = TheRows.Count
+        ProgressBar_Status.Maximum = Start.AGTotalNumbOfFiles
+
+        ReDim Start.AGFiles(Start.AGTotalNumbOfFiles - 1)
+
+        For Each row As DataGridViewRow In TheRows
+            Start.AGFiles(i).FullFilePath = System.IO.Path.Combine(row.Cells(10).Value, row.Cells(1).Value)
+            ' The grid row index is kept so the results can be written back to the correct row.
+            Start.AGFiles(i).GridIndex = row.Index
+            If WhichProcess = Start.AudioGenieSate.SavingTags Or WhichProcess = Start.AudioGenieSate.ReplacingTags Then
+                Start.AGFiles(i).Tag.Artist = row.Cells(2).Value
+                Start.AGFiles(i).Tag.Title = row.Cells(3).Value
+                Start.AGFiles(i).Tag.Album = row.Cells(4).Value
+                Start.AGFiles(i).Tag.Year = row.Cells(5).Value
+                Start.AGFiles(i).Tag.Genre = row.Cells(6).Value
+                Start.AGFiles(i).Tag.Comment = row.Cells(7).Value
+                Start.AGFiles(i).Tag.Track = BuildTrackString(row.Cells(8).Value, row.Cells(9).Value)
+            End If
+            i += 1
+        Next row
+
+        Dim ThreadSomeSub As System.Threading.Thread = Nothing
+        Select Case WhichProcess
+            Case Start.AudioGenieSate.ReadingTags
+                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGReadTags)
+            Case Start.AudioGenieSate.SavingTags
+                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGSaveTags)
+            Case Start.AudioGenieSate.ReplacingTags
+                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGReplaceTags)
+            Case Start.AudioGenieSate.RemovingTags
+                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGRemoveTags)
+        End Select
+        ThreadSomeSub.Priority = Threading.ThreadPriority.Lowest
+        ThreadSomeSub.IsBackground = True
+        ThreadSomeSub.Start()
+
+    End Sub
+
+    ''' <summary>
+    ''' Polls the shared state on the UI thread, as the renamer's Timer1_Tick does. A finished state
+    ''' writes the results back to the rows once and goes back to Idle.
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        Dim Processed As String = "Files processed: " & Format(Start.AGWorkingWithFileNumb, "00000000") & "      Total Files: " & Format(Start.AGTotalNumbOfFiles, "00000000")
+        Select Case Start.AGState
+            Case Start.AudioGenieSate.ReadingTags, Start.AudioGenieSate.ReadingFinished
+                UpdateProgress("Reading ...", Processed)
+            Case Start.AudioGenieSate.SavingTags, Start.AudioGenieSate.SavingFinished
+                UpdateProgress("Saving ...", Processed)
+            Case Start.AudioGenieSate.ReplacingTags, Start.AudioGenieSate.ReplacingFinished
+                UpdateProgress("Replacing ...", Processed)
+            Case Start.AudioGenieSate.RemovingTags, Start.AudioGenieSate.RemovingFinished
+                UpdateProgress("Removing ...", Processed)
+            Case Start.AudioGenieSate.AddingFilesToEditor, Start.AudioGenieSate.AddingFilesToEditorFinished
+                UpdateProgress("Adding files ...", "Files added: " & Format(AddFiles.FilesAddedEditor, "00000000") & "      Files searched: " & Format(AddFiles.FilesSearchedEditor, "00000000"))
+        End Select
+
+        Select Case Start.AGState
+            Case Start.AudioGenieSate.ReadingFinished, Start.AudioGenieSate.SavingFinished, Start.AudioGenieSate.ReplacingFinished, _
+                 Start.AudioGenieSate.RemovingFinished, Start.AudioGenieSate.AddingFilesToEditorFinished
+
+                If Start.AGState = Start.AudioGenieSate.ReadingFinished Then
+                    AfterReading()
+                    Legend.SelectTab(0)
+                ElseIf Start.AGState <> Start.AudioGenieSate.AddingFilesToEditorFinished Then
+                    AfterSaving()
+                    Legend.SelectTab(2)
+                End If
+                Start.AGState = Start.AudioGenieSate.Idle
+
+                Label_Status.Text = "Idle!"
+                ChangeButtonState(True, Buttons.AllButtons, False)
+        End Select
+
+        ' Stop is enabled only during a run that has not already been asked to stop.
+        StopButton.Enabled = Start.AGState <> Start.AudioGenieSate.Idle And Start.Canceller = False
+
+        If Start.AGState = Start.AudioGenieSate.Idle AndAlso Me.Cursor = Cursors.AppStarting Then Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub UpdateProgress(StatusText As String, CountsText As String)
+        ' Maximum is set before Value because a progress bar rejects a Value above its Maximum.
+        ProgressBar_Status.Maximum = Start.AGTotalNumbOfFiles
+        ProgressBar_Status.Value = Start.AGWorkingWithFileNumb
+
+        Label_Status.Text = IIf(Start.Canceller, "Cancelling ...", StatusText)
+        Label_Status2.Text = CountsText & "      Time Elapsed: " & GlobalThings.MilliSecsToTime(My.Computer.Clock.TickCount - Start.AGStartingTime)
+        ToolStrip_Status.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the tags read into each row. The state cell is written last, so it overrides the
+    ''' USER mark that the tag cells' changes set.
+    ''' </summary>
+    Public Sub AfterReading()
+        For Each aFile As Start.FullFileInfo In Start.AGFiles
+            If aFile.Cancelled Then
+                MarkRow(aFile.GridIndex, "CANCEL", PictureBox_USER)
+            ElseIf aFile.NoErrors Then
+                Lista(2, aFile.GridIndex).Value = aFile.Tag.Artist
+                Lista(3, aFile.GridIndex).Value = aFile.Tag.Title
+                Lista(4, aFile.GridIndex).Value = aFile.Tag.Album
+                Lista(5, aFile.GridIndex).Value = aFile.Tag.Year
+                Lista(6, aFile.GridIndex).Value = aFile.Tag.Genre
+                Lista(7, aFile.GridIndex).Value = aFile.Tag.Comment
+                Lista(8, aFile.GridIndex).Value = ExtractTrack(aFile.Tag.Track)
+                Lista(9, aFile.GridIndex).Value = ExtractTotalTracks(aFile.Tag.Track)
+                ' A file counts as NOTAG when artist or title is empty, even if other tags were read.
+                If aFile.Tag.Artist = "" Or aFile.Tag.Title = "" Then
+                    MarkRow(aFile.GridIndex, "NOTAG", PictureBox_NOTAG)
+                Else
+                    MarkRow(aFile.GridIndex, "READOK", PictureBox_READOK)
+                End If
+            Else
+                MarkRow(aFile.GridIndex, "NOTAG", PictureBox_NOTAG)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Marks each row saved, replaced or removed SAVEOK, or ERROR where the file failed.
+    ''' </summary>
+    Public Sub AfterSaving()
+        For Each aFile As Start.FullFileInfo In Start.AGFiles
+            If aFile.Cancelled Then
+                MarkRow(aFile.GridIndex, "CANCEL", PictureBox_USER)
+            ElseIf aFile.NoErrors Then
+                MarkRow(aFile.GridIndex, "SAVEOK", PictureBox_SAVEOK)
+            Else
+                MarkRow(aFile.GridIndex, "ERROR", PictureBox_ERROR)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The state cell takes its colour from the legend's picture box, so grid and legend match.
+    ''' </summary>
+    Private Sub MarkRow(ByVal GridIndex As Integer, ByVal StateText As String, ByVal LegendBox As PictureBox)
+        Lista(0, GridIndex).Style.BackColor = LegendBox.BackColor
+        Lista(0, GridIndex).Value = StateText
+    End Sub
+
+    ''' <summary>
+    ''' This only raises the flag. The run ends when Timer1_Tick sees a finished state.
+    ''' </summary>
+    Private Sub StopButton_Click(sender As Object, e As EventArgs) Handles StopButton.Click
+        Start.Canceller = True
+    End Sub
+
+#End Region
+
+End Class
