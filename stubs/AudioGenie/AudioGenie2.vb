@@ -156,7 +156,9 @@ Public Class AudioGenie2
     Private Sub RemoveTag(ByVal FileName As String, ByVal Which As TagLib.TagTypes)
         Using TheFile As TagLib.File = TagLib.File.Create(FileName)
             If (TheFile.TagTypesOnDisk And Which) = TagLib.TagTypes.None Then Exit Sub
-            TheFile.RemoveTags(Which)
+            ' TagLibSharp adds empty tags of the other kinds on opening, filled from the ones on disk;
+            ' they go too, so that the save writes back only what was on disk, less this tag.
+            TheFile.RemoveTags(Which Or Not TheFile.TagTypesOnDisk)
             TheFile.Save()
         End Using
     End Sub
