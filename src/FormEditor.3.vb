@@ -182,4 +182,181 @@ Partial Public Class FormEditor
 
 #End Region
 
+#Region "Context & Clipboard Menu"
+
+    Private Sub Lista_KeyDown(sender As Object, e As KeyEventArgs) Handles Lista.KeyDown
+        ' Shortcuts are ignored while the grid is disabled during a run.
+        If Lista.Enabled = True Then
+            If (e.KeyCode = Keys.C) And (e.Control = True) Then GlobalThings.CopyFromGrid(Lista)
+            If (e.KeyCode = Keys.V) And (e.Control = True) Then GlobalThings.PasteToGrid(Lista)
+            ' Delete and Backspace both empty every editable selected cell.
+            If e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back Then ListEmptySelected(Lista)
+        End If
+    End Sub
+
+    Private Sub Lista_MouseDown(sender As Object, e As MouseEventArgs) Handles Lista.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            ' The menu item reads SelectedRows(0), so it is enabled only when exactly one row is
+            ' selected.
+            OpenSourceFolderToolStripMenuItem.Enabled = (Lista.SelectedRows.Count = 1)
+            ListaMenu.Show(sender, e.X, e.Y)
+        End If
+    End Sub
+
+    Private Sub OpenSourceFolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenSourceFolderToolStripMenuItem.Click
+        Dim tempstr As String = System.IO.Path.Combine(Lista.SelectedRows(0).Cells(10).Value, Lista.SelectedRows(0).Cells(1).Value)
+        ' explorer /select opens the folder with the file highlighted.
+        Shell("explorer /select, """ & tempstr & """", AppWinStyle.NormalFocus)
+    End Sub
+
+    ''' <summary>
+    ''' Opens Manual.pdf from the program folder with the default viewer. A missing file or viewer
+    ''' only beeps.
+    ''' </summary>
+    Private Sub Menu_Help_Manual_Click(sender As Object, e As EventArgs) Handles Menu_Help_Manual.Click
+        Try
+            Process.Start(System.IO.Path.Combine(Application.StartupPath, "Manual.pdf"))
+        Catch ex As Exception
+            Beep()
+        End Try
+    End Sub
+
+    Private Sub EmptySelectedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmptySelectedToolStripMenuItem.Click
+        ListEmptySelected(Lista)
+    End Sub
+    Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
+        GlobalThings.CopyFromGrid(Lista)
+    End Sub
+    Private Sub PasteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem.Click
+        GlobalThings.PasteToGrid(Lista)
+    End Sub
+
+#End Region
+
+#Region "Selection Tools"
+
+    Private Sub AllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AllToolStripMenuItem.Click
+        Lista.SelectAll()
+    End Sub
+    Private Sub ClearSelectionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearSelectionToolStripMenuItem.Click
+        Lista.ClearSelection()
+    End Sub
+    Private Sub ClearAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearAllToolStripMenuItem.Click
+        Lista.Rows.Clear()
+    End Sub
+    Private Sub InvertSelectionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InvertSelectionToolStripMenuItem.Click
+        For Each CurrentRow As DataGridViewRow In Lista.Rows
+            CurrentRow.Selected = Not CurrentRow.Selected
+        Next
+    End Sub
+    Private Sub ClearSelectionToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ClearSelectionToolStripMenuItem1.Click
+        For Each CurrentRow As DataGridViewRow In Lista.SelectedRows
+            Lista.Rows.Remove(CurrentRow)
+        Next
+        ListEmptySelected(Lista)
+    End Sub
+
+    Private Sub READOKToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles READOKToolStripMenuItem.Click
+        SelectTheseRows(Lista, "READOK")
+    End Sub
+    Private Sub NOTAGToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NOTAGToolStripMenuItem.Click
+        SelectTheseRows(Lista, "NOTAG")
+    End Sub
+    Private Sub SYNOKToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SYNOKToolStripMenuItem.Click
+        SelectTheseRows(Lista, "SYNOK")
+    End Sub
+    Private Sub SYNERRToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SYNERRToolStripMenuItem.Click
+        SelectTheseRows(Lista, "SYNERR")
+    End Sub
+    Private Sub FOUNDToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FOUNDToolStripMenuItem.Click
+        SelectTheseRows(Lista, "FOUND")
+    End Sub
+    Private Sub NOFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NOFToolStripMenuItem.Click
+        SelectTheseRows(Lista, "NOF")
+    End Sub
+    Private Sub SAVEOKToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SAVEOKToolStripMenuItem.Click
+        SelectTheseRows(Lista, "SAVEOK")
+    End Sub
+    Private Sub ERRORToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ERRORToolStripMenuItem.Click
+        SelectTheseRows(Lista, "ERROR")
+    End Sub
+    Private Sub EMPTYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EMPTYToolStripMenuItem.Click
+        SelectTheseRows(Lista, "EMPTY")
+    End Sub
+
+#End Region
+
+#Region "Grid and settings"
+
+    Private Sub Lista_DragDrop(sender As Object, e As DragEventArgs) Handles Lista.DragDrop
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            Dim DroppedItems() As Object = e.Data.GetData(DataFormats.FileDrop)
+            Call New AddFiles().AddItems(DroppedItems, Lista, AddFiles.Target.Editor)
+        End If
+    End Sub
+    Private Sub Lista_DragEnter(sender As Object, e As DragEventArgs) Handles Lista.DragEnter
+        'See if the data includes a list of files. If so, let the user drop them...
+        If e.Data.GetDataPresent(DataFormats.FileDrop) And Button_AddFiles.Enabled Then
+            e.Effect = DragDropEffects.Copy
+        Else
+            e.Effect = DragDropEffects.None
+        End If
+    End Sub
+    Private Sub Lista_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles Lista.CellValueChanged
+        ' A changed cell other than the state marks its row as altered by the user.
+        If e.ColumnIndex > 0 Then
+            Try
+                Lista.Rows(e.RowIndex).Cells(0).Style.BackColor = PictureBox_USER.BackColor
+                Lista.Rows(e.RowIndex).Cells(0).Value = "USER"
+            Catch
+            End Try
+        End If
+    End Sub
+    Private Sub Lista_EnabledChanged(sender As Object, e As EventArgs) Handles Lista.EnabledChanged
+        ' Growing and then shrinking by one pixel forces a repaint after re-enabling.
+        If Lista.Enabled Then
+            Lista.Size = New Size(Lista.Size.Width + 1, Lista.Size.Height + 1)
+            Lista.Size = New Size(Lista.Size.Width - 1, Lista.Size.Height - 1)
+        End If
+    End Sub
+    Private Sub TextBox_FilenameSyntax_TextChanged(sender As Object, e As EventArgs) Handles TextBox_FilenameSyntax.TextChanged
+        Label_FilenameSyntax.Text = FilenameSyntaxInWords(TextBox_FilenameSyntax.Text)
+    End Sub
+    Private Sub TextBox_AcceptedFileTypes_TextChanged(sender As Object, e As EventArgs) Handles TextBox_AcceptedFileTypes.TextChanged
+        AddFiles.FormEditorTextBox_AcceptedFileTypes = TextBox_AcceptedFileTypes.Text
+    End Sub
+    Private Sub CheckBox_RestrictFileTypes_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_RestrictFileTypes.CheckedChanged
+        AddFiles.FormEditorCheckBox_RestrictFileTypes = CheckBox_RestrictFileTypes.Checked
+    End Sub
+
+#End Region
+
+#Region "Form State"
+
+    Private Sub FormEditor_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' As in the renamer, the form is only hidden, keeping its list and settings; the program
+        ' ends once both windows are hidden.
+        Start.SaveSizes(Start.WhichForm.FormEditor)
+        e.Cancel = True
+        Me.Hide()
+        Start.LastFormOpenWasFormRenamer = False
+        Start.CheckIfUserExits()
+    End Sub
+    Private Sub FormEditor_Deactivate(sender As Object, e As EventArgs) Handles Me.Deactivate
+        ' Closing Start, the launcher, ends nothing while a work window is open.
+        If Not FormRenamer.Visible() Then Start.Close()
+    End Sub
+    Private Sub FormEditor_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        ' Resize and LocationChanged also fire while the form is being set up.
+        If FormHasLoaded Then My.Forms.Start.UpdateWindowState(Start.WhichForm.FormEditor)
+    End Sub
+    Private Sub FormEditor_LocationChanged(sender As Object, e As EventArgs) Handles Me.LocationChanged
+        If FormHasLoaded Then My.Forms.Start.UpdateWindowState(Start.WhichForm.FormEditor)
+    End Sub
+    Private Sub FormEditor_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then Start.Canceller = True
+    End Sub
+
+#End Region
+
 End Class

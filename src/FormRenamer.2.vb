@@ -187,7 +187,7 @@ Partial Public Class FormRenamer
 
                 ' Val of an empty or non-numeric character gives 0, which matches no case below.
                 ' The codes 1-8 must stay in step with the label text built in
-                ' TextBox_FilenameSyntax_TextChanged.
+                ' GlobalThings.FilenameSyntaxInWords.
                 Select Case CInt(Val(Mid(NewName, StepCounter + 1, 1)))
 
                     Case 1 'Author
@@ -656,78 +656,7 @@ Partial Public Class FormRenamer
 
         'This updates the label of the Filename Syntax TextBox to let the user know in plain language what is currently selected.
 
-        Dim TempText As String = TextBox_FilenameSyntax.Text
-        Dim LabelText As String = ""
-        Dim Counter As Integer
-        Dim TestChar As String
-        Dim TempTestChar As String
-
-        Try
-
-            For Counter = 1 To TempText.Length
-
-                TestChar = Mid(TempText, Counter, 1)
-
-                If TestChar = "%" Then
-
-                    ' IIf evaluates both branches, but Mid past the end returns "" without error.
-                    ' "error" stands in for the missing code character so that the Like test
-                    ' fails.
-                    TempTestChar = CStr(IIf(Counter = TempText.Length, "error", Mid(TempText, Counter + 1, 1)))
-
-                    ' Like "#" matches exactly one digit, 0-9. The digits 0 and 9 then fall into
-                    ' Case Else below.
-                    If TempTestChar Like "#" And Not TempTestChar = "" Then
-
-                        'LABEL
-                        Select Case CInt(Val(TempTestChar))
-                            Case 1
-                                LabelText += "Artist"
-                            Case 2
-                                LabelText += "Song Title"
-                            Case 3
-                                LabelText += "Album"
-                            Case 4
-                                LabelText += "Year"
-                            Case 5
-                                LabelText += "Genre"
-                            Case 6
-                                LabelText += "Comment"
-                            Case 7
-                                LabelText += "Track"
-                            Case 8
-                                LabelText += "Total Tracks"
-                            Case Else
-                                Label_FilenameSyntax.Text = "Syntax error!"
-                                Exit Sub
-                        End Select
-
-                        ' Skips the digit just consumed, the same way BuildID3Filename does.
-                        Counter += 1
-
-                    Else
-
-                        Label_FilenameSyntax.Text = "Syntax error!"
-                        Exit Sub
-
-                    End If
-
-                Else
-
-                    LabelText += TestChar
-
-                End If
-
-            Next
-
-            Label_FilenameSyntax.Text = LabelText
-
-        Catch ex As Exception
-
-            Label_FilenameSyntax.Text = "Syntax error!"
-
-        End Try
-
+        Label_FilenameSyntax.Text = FilenameSyntaxInWords(TextBox_FilenameSyntax.Text)
 
     End Sub
     Private Sub FormRenamer_Deactivate(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Deactivate
@@ -783,64 +712,49 @@ Partial Public Class FormRenamer
         Lista.SelectAll()
 
     End Sub
-    Private Sub SelectTheseRows(ByVal StateText As String)
-
-        Dim CurrentRow As DataGridViewRow
-
-        For Each CurrentRow In Lista.Rows
-
-            If CurrentRow.Cells(0).Value = StateText Then
-
-                CurrentRow.Selected = True
-
-            End If
-
-        Next
-
-    End Sub
     Private Sub OKTAGToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OKTAGToolStripMenuItem.Click
 
-        SelectTheseRows("OKTAG")
+        SelectTheseRows(Lista, "OKTAG")
 
     End Sub
     Private Sub TAGToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TAGToolStripMenuItem.Click
 
-        SelectTheseRows("TAG")
+        SelectTheseRows(Lista, "TAG")
 
     End Sub
     Private Sub OKFIXToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OKFIXToolStripMenuItem.Click
 
-        SelectTheseRows("OKFIX")
+        SelectTheseRows(Lista, "OKFIX")
 
     End Sub
     Private Sub FIXToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FIXToolStripMenuItem.Click
 
-        SelectTheseRows("FIX")
+        SelectTheseRows(Lista, "FIX")
 
     End Sub
     Private Sub WANTINGToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WANTINGToolStripMenuItem.Click
 
-        SelectTheseRows("WANTING")
+        SelectTheseRows(Lista, "WANTING")
 
     End Sub
     Private Sub RENAMEDToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RENAMEDToolStripMenuItem1.Click
 
-        SelectTheseRows("RENAMED")
+        SelectTheseRows(Lista, "RENAMED")
 
     End Sub
     Private Sub EXISTSToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles EXISTSToolStripMenuItem.Click
 
-        SelectTheseRows("EXISTS")
+        SelectTheseRows(Lista, "EXISTS")
 
     End Sub
     Private Sub ERRORToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ERRORToolStripMenuItem.Click
 
-        SelectTheseRows("ERROR")
+        SelectTheseRows(Lista, "ERROR")
 
     End Sub
     Private Sub EMPTYToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles EMPTYToolStripMenuItem.Click
 
-        SelectTheseRows("EMPTY")
+        SelectTheseRows(Lista, "EMPTY")
 
     End Sub
 
@@ -865,7 +779,7 @@ Partial Public Class FormRenamer
 
         Next
 
-        ListEmptySelected()
+        ListEmptySelected(Lista)
 
     End Sub
 

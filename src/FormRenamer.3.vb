@@ -30,23 +30,6 @@ Partial Public Class FormRenamer
             End Try
         Next
     End Sub
-    ''' <summary>
-    ''' Editable selected cells are set to an empty string. Read-only cells and failed assignments
-    ''' are skipped.
-    ''' </summary>
-    Private Sub ListEmptySelected()
-        Dim cell As DataGridViewCell
-        Dim ex As Exception
-        For Each cell In Lista.SelectedCells
-            Try
-                If Not cell.ReadOnly Then
-                    cell.Value = ""
-                End If
-            Catch ex
-                'do nothing
-            End Try
-        Next
-    End Sub
     Private Sub Lista_KeyDown(sender As Object, e As KeyEventArgs) Handles Lista.KeyDown
 
         ' Shortcuts are ignored while the grid is disabled during a run.
@@ -59,7 +42,7 @@ Partial Public Class FormRenamer
             End If
             ' Delete and Backspace both empty every editable selected cell.
             If e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back Then
-                ListEmptySelected()
+                ListEmptySelected(Lista)
             End If
         End If
     End Sub
@@ -77,7 +60,7 @@ Partial Public Class FormRenamer
         End Try
     End Sub
     Private Sub EmptySelectedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmptySelectedToolStripMenuItem.Click
-        ListEmptySelected()
+        ListEmptySelected(Lista)
     End Sub
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
         GlobalThings.CopyFromGrid(Lista)
@@ -468,7 +451,7 @@ Partial Public Class FormRenamer
 
 #Region "Hotkeys"
     Private Sub FormRenamer_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Escape Then Canceller = True
+        If e.KeyCode = Keys.Escape Then Start.Canceller = True
     End Sub
 #End Region
 

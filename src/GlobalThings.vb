@@ -92,6 +92,84 @@ Module GlobalThings
 
 #Region "Import from FreeDB/Cddb"
 
+    ''' <summary>
+    ''' Tells a filename syntax in plain words, as the Filename Syntax label of both windows shows it,
+    ''' or "Syntax error!".
+    ''' </summary>
+    Public Function FilenameSyntaxInWords(ByVal TempText As String) As String
+
+        Dim LabelText As String = ""
+        Dim Counter As Integer
+        Dim TestChar As String
+        Dim TempTestChar As String
+
+        Try
+
+            For Counter = 1 To TempText.Length
+
+                TestChar = Mid(TempText, Counter, 1)
+
+                If TestChar = "%" Then
+
+                    ' IIf evaluates both branches, but Mid past the end returns "" without error.
+                    ' "error" stands in for the missing code character so that the Like test
+                    ' fails.
+                    TempTestChar = CStr(IIf(Counter = TempText.Length, "error", Mid(TempText, Counter + 1, 1)))
+
+                    ' Like "#" matches exactly one digit, 0-9. The digits 0 and 9 then fall into
+                    ' Case Else below.
+                    If TempTestChar Like "#" And Not TempTestChar = "" Then
+
+                        'LABEL
+                        Select Case CInt(Val(TempTestChar))
+                            Case 1
+                                LabelText += "Artist"
+                            Case 2
+                                LabelText += "Song Title"
+                            Case 3
+                                LabelText += "Album"
+                            Case 4
+                                LabelText += "Year"
+                            Case 5
+                                LabelText += "Genre"
+                            Case 6
+                                LabelText += "Comment"
+                            Case 7
+                                LabelText += "Track"
+                            Case 8
+                                LabelText += "Total Tracks"
+                            Case Else
+                                Return "Syntax error!"
+                        End Select
+
+                        ' Skips the digit just consumed, the same way BuildID3Filename does.
+                        Counter += 1
+
+                    Else
+
+                        Return "Syntax error!"
+
+                    End If
+
+                Else
+
+                    LabelText += TestChar
+
+                End If
+
+            Next
+
+            Return LabelText
+
+        Catch ex As Exception
+
+            Return "Syntax error!"
+
+        End Try
+
+
+    End Function
+
     Public Function ExtractTrack(ByVal TracksString As String) As String
         Dim ReturnTrack As String = ""
         ' "3/12" gives "3"; text without "/" is returned whole, so "" gives "".
@@ -343,7 +421,7 @@ Module GlobalThings
             Case Start.WhichForm.FormEditor
                 ' The pairs come from that form's replacement text and delimiter; for any other
                 ' form nothing is replaced and the text is only trimmed.
-                GotReplamentsArray = MakeStructuredReplamentsArray(FormEditor.TextBox_Replacements.Text, FormEditor.TextBox_Delimeter.Text, ReplamentsArray)
+                GotReplamentsArray = MakeStructuredReplamentsArray(FormEditor.TextBox_Replacements.Text, FormEditor.TextBox_DelimeterReplace.Text, ReplamentsArray)
             Case Start.WhichForm.FormRenamer
                 GotReplamentsArray = MakeStructuredReplamentsArray(FormRenamer.TextBox_Replacements.Text, FormRenamer.TextBox_Delimeter.Text, ReplamentsArray)
         End Select
@@ -498,25 +576,46 @@ Module GlobalThings
 
 #Region "Copy/paste routines"
 
+    ''' <summary>
+    ''' Editable selected cells are set to an empty string. Read-only cells and failed assignments
+    ''' are skipped.
+    ''' </summary>
+    Public Sub ListEmptySelected(ByVal Lista As DataGridView)
+        Dim cell As DataGridViewCell
+        Dim ex As Exception
+        For Each cell In Lista.SelectedCells
+            Try
+                If Not cell.ReadOnly Then
+                    cell.Value = ""
+                End If
+            Catch ex
+                'do nothing
+            End Try
+        Next
+    End Sub
+    Public Sub SelectTheseRows(ByVal Lista As DataGridView, ByVal StateText As String)
+
+        Dim CurrentRow As DataGridViewRow
+
+        For Each CurrentRow In Lista.Rows
+
+            If CurrentRow.Cells(0).Value = StateText Then
+
+                CurrentRow.Selected = True
+
+            End If
+
+        Next
+
+    End Sub
     Public Function GetVisibleColsFromGrid(ByVal FromGrid As DataGridView) As List(Of Integer)
 
         Dim ReturnValue As New List(Of Integer)
 
         ' Columns are walked in display order, so the list maps a display position to a column
-        ' index. The grid needs at least one visible column, since GetLastColumn otherwise returns
-        ' Nothing.
-        Dim myFinalCol As Integer = FromGrid.Columns.GetLastColumn(DataGridViewElementStates.Visible, DataGridViewElementStates.None).Index
-        Dim myinitializeValue As Boolean = False
-        Dim myFirstCol As Integer
-        Do
-            If myinitializeValue = False Then
-                myFirstCol = FromGrid.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index
-                myinitializeValue = True
-            Else
-                myFirstCol = FromGrid.Columns.GetNextColumn(FromGrid.Columns(myFirstCol), DataGridViewElementStates.Visible, DataGridViewElementStates.None).Index
-            End If
-            ReturnValue.Add(myFirstCol)
-        Loop Until myFirstCol = myFinalCol
+        ' index. They are sorted by hand: Mono's GetFirstColumn, GetNextColumn and GetLastColumn
+        ' return Nothing.
+        ReturnValue.AddRange(From Column As DataGridViewColumn In FromGrid.Columns Where Column.Visible Order By Column.DisplayIndex Select Column.Index)
         Return ReturnValue
 
     End Function

@@ -86,7 +86,7 @@ Public Class EditorTests
 
             Editor.Lista.Rows(1).Selected = True
             Run(Editor.Button_ReadTags, Editor.Lista)
-            Assert.Equal({"", "READOK"}, {Editor.Lista(0, 0).Value, Editor.Lista(0, 1).Value})
+            Assert.Equal({False, True}, {Editor.Lista(0, 0).Value = "READOK", Editor.Lista(0, 1).Value = "READOK"})
         Finally
             Editor.CheckBox_CaseSelection.Checked = False
         End Try

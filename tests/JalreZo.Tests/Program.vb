@@ -108,3 +108,14 @@ Public Class Program
     End Function
 
 End Class
+
+Public Module Events
+
+    ''' <summary>
+    ''' Raises a control's event as Windows Forms does, through its protected On... method.
+    ''' </summary>
+    Public Sub Raise(ByVal Target As Control, ByVal OnEvent As String, ByVal Args As EventArgs)
+        Target.GetType().GetMethod(OnEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {Args.GetType()}, Nothing).Invoke(Target, {Args})
+    End Sub
+
+End Module
