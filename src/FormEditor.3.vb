@@ -209,16 +209,8 @@ Partial Public Class FormEditor
         Shell("explorer /select, """ & tempstr & """", AppWinStyle.NormalFocus)
     End Sub
 
-    ''' <summary>
-    ''' Opens Manual.pdf from the program folder with the default viewer. A missing file or viewer
-    ''' only beeps.
-    ''' </summary>
     Private Sub Menu_Help_Manual_Click(sender As Object, e As EventArgs) Handles Menu_Help_Manual.Click
-        Try
-            Process.Start(System.IO.Path.Combine(Application.StartupPath, "Manual.pdf"))
-        Catch ex As Exception
-            Beep()
-        End Try
+        GlobalThings.OpenManual()
     End Sub
 
     Private Sub EmptySelectedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmptySelectedToolStripMenuItem.Click

@@ -52,12 +52,7 @@ Partial Public Class FormRenamer
     ''' only beeps.
     ''' </summary>
     Private Sub Menu_Help_Manual_Click(sender As Object, e As EventArgs) Handles Menu_Help_Manual.Click
-        Try
-            Dim TheFileExe As String = System.IO.Path.Combine(Application.StartupPath, "Manual.pdf")
-            Process.Start(TheFileExe)
-        Catch ex As Exception
-            Beep()
-        End Try
+        GlobalThings.OpenManual()
     End Sub
     Private Sub EmptySelectedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmptySelectedToolStripMenuItem.Click
         ListEmptySelected(Lista)

@@ -90,6 +90,27 @@ Module GlobalThings
 
 #End Region
 
+#Region "Manual"
+
+    ''' <summary>
+    ''' Opens Manual.pdf from the program folder with the default viewer. A missing file or viewer
+    ''' only beeps. Mono starts no file that isn't a program, so there it goes to xdg-open.
+    ''' </summary>
+    Public Sub OpenManual()
+        Try
+            Dim TheFileExe As String = System.IO.Path.Combine(Application.StartupPath, "Manual.pdf")
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start("xdg-open", """" & TheFileExe & """")
+            Else
+                Process.Start(TheFileExe)
+            End If
+        Catch ex As Exception
+            Beep()
+        End Try
+    End Sub
+
+#End Region
+
 #Region "Import from FreeDB/Cddb"
 
     ''' <summary>

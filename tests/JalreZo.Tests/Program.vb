@@ -19,7 +19,7 @@ Public Class Program
         Start.Canceller = False
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         IO.Directory.Delete(Folder, True)
         IO.Directory.Delete(SettingsFolder, True)
     End Sub
