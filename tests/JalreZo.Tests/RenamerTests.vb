@@ -71,4 +71,16 @@ Public Class RenamerTests
         Assert.True(IO.File.Exists(File))
     End Sub
 
+    <Fact>
+    Public Sub RenameTakesAFileAlreadyNamedFromItsTagsAsDone()
+        Dim File As String = MakeMp3("Artist - Title.mp3", "Artist", "Title")
+        ShowWithFiles(Renamer, Renamer.Lista, AddFiles.Target.Renamer, File)
+        Run(Renamer.Button_StepPreview, Renamer.Lista)
+
+        Run(Renamer.Button_StepRename, Renamer.Lista)
+
+        Assert.Equal("RENAMED", Row.Cells(0).Value)
+        Assert.True(IO.File.Exists(File))
+    End Sub
+
 End Class
