@@ -62,6 +62,18 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub SearchFindsTheRowsWithOneOfThePieces()
+        ShowWithFiles(Editor, Editor.Lista, AddFiles.Target.Editor, MakeMp3("k.mp3", "Alpha", "One"), MakeMp3("l.mp3", "Beta", "Two"))
+        Run(Editor.Button_ReadTags, Editor.Lista)
+        Editor.TextBox_StringToSearch.Text = "Gamma;Two"
+        Editor.TabControl1.SelectTab(Editor.TabPage5)
+
+        Run(Editor.Button_Search, Editor.Lista)
+
+        Assert.Equal({"NOF", "FOUND"}, {Editor.Lista(0, 0).Value, Editor.Lista(0, 1).Value})
+    End Sub
+
+    <Fact>
     Public Sub FilesThatFailAreMarked()
         Dim NotAudio As String = IO.Path.Combine(Folder, "e.mp3")
         IO.File.WriteAllText(NotAudio, "no audio here")

@@ -19,6 +19,24 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub SwitchToMovesOrCopiesTheSelectedRows()
+        ShowWithFiles(Renamer, Renamer.Lista, AddFiles.Target.Renamer, MakeMp3("a.mp3"), MakeMp3("b.mp3"))
+        Editor.Lista.Rows.Clear()
+        Renamer.Lista.Rows(0).Selected = True
+
+        Renamer.Menu_SwitchTo_TagEditor_AndMove.PerformClick()
+        Pump(Function() Start.AGState = Start.AudioGenieSate.Idle AndAlso Editor.Lista.Enabled)
+        Assert.Equal({"a.mp3"}, From Row As DataGridViewRow In Editor.Lista.Rows Select CStr(Row.Cells(1).Value))
+        Assert.Equal({"b"}, From Row As DataGridViewRow In Renamer.Lista.Rows Select CStr(Row.Cells(2).Value))
+
+        Editor.Lista.Rows(0).Selected = True
+        Editor.Menu_SwitchTo_FileRenamer_AndCopy.PerformClick()
+        Pump(Function() Start.AGState = Start.AudioGenieSate.Idle AndAlso Renamer.Lista.Enabled)
+        Assert.Equal({"a.mp3"}, From Row As DataGridViewRow In Editor.Lista.Rows Select CStr(Row.Cells(1).Value))
+        Assert.Equal({"b", "a"}, From Row As DataGridViewRow In Renamer.Lista.Rows Select CStr(Row.Cells(2).Value))
+    End Sub
+
+    <Fact>
     Public Sub EscCancelsARunInEitherWindow()
         Editor.Show()
         Renamer.Show()
