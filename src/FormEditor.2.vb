@@ -717,7 +717,9 @@ Partial Public Class FormEditor
         For TMPSTR1 = 1 To Len(TextBox_StringToSearch.Text) - Len(DELIMETER) + 1
 
             ' JOS LÖYTYY, LISÄÄ
-            If Mid(TextBox_StringToSearch.Text, TMPSTR1, Len(DELIMETER)) = DELIMETER Then MONTAKO = MONTAKO + 1
+            ' An empty delimiter is never counted, so the whole search text is one piece. A match is
+            ' skipped over, as Split does, so the count never runs past the pieces.
+            If Len(DELIMETER) > 0 And Mid(TextBox_StringToSearch.Text, TMPSTR1, Len(DELIMETER)) = DELIMETER Then MONTAKO = MONTAKO + 1 : TMPSTR1 = TMPSTR1 + Len(DELIMETER) - 1
         Next
 
         ' TARKISTA TAGIT
@@ -733,9 +735,9 @@ Partial Public Class FormEditor
                 End If
                 ' Empty pieces, such as one left by a trailing delimiter, are skipped.
                 If Not TAHAN = "" Then
-                    ' Like treats ?, #, * and [ ] in a piece as pattern characters, not literals.
-                    ' The first match ends the row as FOUND.
-                    If TMPCHAR Like "*" & TAHAN & "*" Then
+                    ' OmaLike treats ?, # and * in a piece as pattern characters and brackets as
+                    ' literals. The first match ends the row as FOUND.
+                    If OmaLike(TMPCHAR, "*" & TAHAN & "*") Then
                         Rivi.Cells(0).Style.BackColor = PictureBox_FOUND.BackColor 'löytyy
                         Rivi.Cells(0).Value = "FOUND" 'löytyy
                         Exit Sub

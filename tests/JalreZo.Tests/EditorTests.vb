@@ -63,14 +63,21 @@ Public Class EditorTests
 
     <Fact>
     Public Sub SearchFindsTheRowsWithOneOfThePieces()
-        ShowWithFiles(Editor, Editor.Lista, AddFiles.Target.Editor, MakeMp3("k.mp3", "Alpha", "One"), MakeMp3("l.mp3", "Beta", "Two"))
+        ShowWithFiles(Editor, Editor.Lista, AddFiles.Target.Editor, MakeMp3("k.mp3", "Alpha", "One"), MakeMp3("l.mp3", "Beta", "[Two]"))
         Run(Editor.Button_ReadTags, Editor.Lista)
-        Editor.TextBox_StringToSearch.Text = "Gamma;Two"
         Editor.TabControl1.SelectTab(Editor.TabPage5)
+        ' A bracket is a plain character, an empty delimiter leaves one piece, and ";;" in ";;;"
+        ' splits once.
+        Dim Searches(,) As String = {{"Gamma;Two", ";"}, {"Gamma;[Two", ";"}, {"Two", ""}, {"Beta;;;x", ";;"}}
 
-        Run(Editor.Button_Search, Editor.Lista)
+        For i As Integer = 0 To Searches.GetUpperBound(0)
+            Editor.TextBox_StringToSearch.Text = Searches(i, 0)
+            Editor.TextBox_Delimeter.Text = Searches(i, 1)
+            Run(Editor.Button_Search, Editor.Lista)
 
-        Assert.Equal({"NOF", "FOUND"}, {Editor.Lista(0, 0).Value, Editor.Lista(0, 1).Value})
+            Assert.Equal({"NOF", "FOUND"}, {Editor.Lista(0, 0).Value, Editor.Lista(0, 1).Value})
+        Next
+        Editor.TextBox_Delimeter.Text = ";"
     End Sub
 
     <Fact>
