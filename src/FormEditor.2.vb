@@ -557,6 +557,8 @@ Partial Public Class FormEditor
 
                 'increase the placeholder count
                 TMPLOOPCOUNT = TMPLOOPCOUNT + 1   'tmp placeholder count
+                ' The first placeholder sets the flag; a delimiter not found later clears it.
+                If TMPLOOPCOUNT = 1 Then OnnistuiSyntays = True
 
                 'extract placeholder number from syntax string
                 TMPNUMB = Str(Mid(TMPFULLSYNTAX, 2, 1))
@@ -612,7 +614,6 @@ Partial Public Class FormEditor
                         Else
 
                             TMPFULLFILENAME = Strings.Right(TMPFULLFILENAME, Len(TMPFULLFILENAME) - Len(TMPCHAR2) - Len(TMPPOISTO))
-                            OnnistuiSyntays = True
 
                         End If
 
@@ -679,8 +680,8 @@ Partial Public Class FormEditor
 
             ' HOKKUS POKKUS BACKGROUND COLOR AND STRING
             Rivi.Cells(0).Style.BackColor = PictureBox_SYNOK.BackColor
-            ' OnnistuiSyntays is only set where a delimiter is cut, so it reflects the last such
-            ' cut. A syntax with a single placeholder and no delimiter leaves it False.
+            ' OnnistuiSyntays stays True only when every delimiter was found in the name. A
+            ' syntax with no placeholder leaves it False.
             Rivi.Cells(0).Value = "SYNOK"
 
         Else

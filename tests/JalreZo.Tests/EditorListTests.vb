@@ -132,6 +132,12 @@ Public Class EditorListTests
         Editor.Button_Preview.PerformClick()
 
         Assert.Equal({"SYNOK", "Artist", "Title", "03"}, {Grid(0, 0).Value, Grid(2, 0).Value, Grid(3, 0).Value, Grid(8, 0).Value})
+
+        ' A delimiter missing from the name marks the row, even when a later one is found.
+        Editor.TextBox_FilenameSyntax.Text = "%1 - %2 (%3)"
+        Grid(1, 0).Value = "Artist (Live).mp3"
+        Editor.Button_Preview.PerformClick()
+        Assert.Equal("SYNERR", Grid(0, 0).Value)
         Editor.TextBox_FilenameSyntax.Text = "%1 - %2"
     End Sub
 
