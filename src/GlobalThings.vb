@@ -693,9 +693,9 @@ Module GlobalThings
             Dim myCellCount As Integer
             For i = 0 To myNewPlayLines.Length - 1
                 Dim mySelRow() As String = Split(myNewPlayLines(i), vbTab)
-                ' Blank lines, such as the one after a trailing CRLF, are skipped. Lines split
-                ' only on CRLF, so LF-only text stays one row.
-                If mySelRow.Length <= 1 And Trim(mySelRow(0)) = "" Then Continue For
+                ' A blank last line, the one after a trailing CRLF, is skipped; a blank line before
+                ' it is an empty value. Lines split only on CRLF, so LF-only text stays one row.
+                If mySelRow.Length <= 1 And Trim(mySelRow(0)) = "" And i = myNewPlayLines.Length - 1 Then Continue For
                 If i = 0 Then
                     myCellCount = mySelRow.Length
                 Else

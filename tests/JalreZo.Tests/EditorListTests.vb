@@ -54,7 +54,7 @@ Public Class EditorListTests
 
     <Fact>
     Public Sub CopyAndPasteGoThroughTheClipboard()
-        Dim Grid As DataGridView = States("A", "B")
+        Dim Grid As DataGridView = States("A", "B", "C")
         Grid(2, 0).Value = "Artist"
         Grid(2, 0).Selected = True
         Editor.CopyToolStripMenuItem.PerformClick()
@@ -62,6 +62,19 @@ Public Class EditorListTests
         Grid(3, 1).Selected = True
         Editor.PasteToolStripMenuItem.PerformClick()
         Assert.Equal("Artist", Grid(3, 1).Value)
+
+        ' An empty cell in a copied column stays in its row.
+        Grid(2, 1).Value = ""
+        Grid(2, 2).Value = "Other"
+        Grid.ClearSelection()
+        For Row As Integer = 0 To 2
+            Grid(2, Row).Selected = True
+        Next
+        Editor.CopyToolStripMenuItem.PerformClick()
+        Grid.ClearSelection()
+        Grid(4, 0).Selected = True
+        Editor.PasteToolStripMenuItem.PerformClick()
+        Assert.Equal({"Artist", "", "Other"}, {Grid(4, 0).Value, Grid(4, 1).Value, Grid(4, 2).Value})
     End Sub
 
     <Fact>
