@@ -784,7 +784,7 @@ Partial Public Class FormEditor
             CurrentFilename = Path.Combine(CurrentRow.Cells(10).Value, CurrentRow.Cells(1).Value)
 
             ' RESIZE ARRAY
-            ReDim Preserve FileArray(Counter)
+            ReDim Preserve FileArray(Counter - 1)
 
             ' ADD CURRENT FILE TO UPDATED ARRAY
             FileArray(Counter - 1) = CurrentFilename

@@ -564,10 +564,9 @@ Partial Public Class FormRenamer
 
                 CurrentFilename = Path.Combine(CStr(CurrentRow.Cells(1).Value), CStr(CurrentRow.Cells(2).Value & CurrentRow.Cells(3).Value))
 
-                ' The upper bound equals the count, so after n rows the array has n+1 slots, with
-                ' the last one left Nothing. For example, three rows fill indexes 0-2 and leave
-                ' index 3 empty.
-                ReDim Preserve FileList(TempInt)
+                ' The upper bound is the count less one, so after n rows the array has n slots.
+                ' For example, three rows fill indexes 0-2.
+                ReDim Preserve FileList(TempInt - 1)
 
                 FileList(TempInt - 1) = CurrentFilename
 
