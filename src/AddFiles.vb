@@ -68,11 +68,11 @@ Public Class AddFiles
         Dim CheckFileTypes As Boolean
         If Target = Target.Editor Then
             If Start.Canceller = True Then Exit Sub
-            AllowedFileTypes = Split(FormEditorTextBox_AcceptedFileTypes, ";")
+            AllowedFileTypes = FormEditorTextBox_AcceptedFileTypes.Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
             CheckFileTypes = FormEditorCheckBox_RestrictFileTypes
         ElseIf Target = Target.Renamer Then
             If Start.Canceller = True Then Exit Sub
-            AllowedFileTypes = Split(FormRenamerTextBox_AcceptedFileTypes, ";")
+            AllowedFileTypes = FormRenamerTextBox_AcceptedFileTypes.Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
             CheckFileTypes = FormRenamerCheckBox_RestrictFileTypes
         End If
         ' With the restriction off, every file is added and counted as both searched and
@@ -104,7 +104,7 @@ Public Class AddFiles
                 If CurrectFileType <> "" Then
                     ' The match ignores case and the leading dot is optional, so "mp3" and
                     ' ".MP3" both accept "song.Mp3". Empty entries, such as the one after a
-                    ' trailing ";", are skipped.
+                    ' trailing ";", are dropped by the split.
                     If UCase(Path.GetExtension(FilePath)) = IIf(Left(CurrectFileType, 1) = ".", "", ".") & UCase(CurrectFileType) Then
                         If Target = Target.Editor Then
                             FilesAddedEditor = FilesAddedEditor + 1
@@ -127,8 +127,7 @@ Public Class AddFiles
                         Exit For
                     Else
                         ' A non-matching file counts as searched only when this is the last
-                        ' entry in the list. If the list ends in an empty entry, the file is
-                        ' never counted as searched.
+                        ' entry in the list.
                         If i = AllowedFileTypes.Length Then
                             If Target = Target.Editor Then
                                 FilesSearchedEditor = FilesSearchedEditor + 1
@@ -185,13 +184,12 @@ Public Class AddFiles
         If Target = Target.Editor Then
             ' Done runs on the worker thread. The finished state is set only when the last
             ' active run for this target ends.
-            AddingFilesToEditor -= 1
-            If AddingFilesToEditor = 0 Then
+            ' Interlocked keeps the count right when this meets another run's start or end.
+            If Interlocked.Decrement(AddingFilesToEditor) = 0 Then
                 Start.AGState = Start.AudioGenieSate.AddingFilesToEditorFinished
             End If
         ElseIf Target = Target.Renamer Then
-            AddingFilesToRenamer -= 1
-            If AddingFilesToRenamer = 0 Then
+            If Interlocked.Decrement(AddingFilesToRenamer) = 0 Then
                 Start.AGState = Start.AudioGenieSate.AddingFilesToRenamerFinished
             End If
         End If
@@ -223,7 +221,7 @@ Public Class AddFiles
                 FilesSearchedEditor = 0
                 Start.AGStartingTime = My.Computer.Clock.TickCount
             End If
-            AddingFilesToEditor = AddingFilesToEditor + 1
+            Interlocked.Increment(AddingFilesToEditor)
             Start.AGState = Start.AudioGenieSate.AddingFilesToEditor
         ElseIf Target = Target.Renamer Then
             'If the thread is canceled and the user has already queued another thread for scanning
@@ -232,7 +230,7 @@ Public Class AddFiles
                 FilesSearchedRenamer = 0
                 Start.AGStartingTime = My.Computer.Clock.TickCount
             End If
-            AddingFilesToRenamer = AddingFilesToRenamer + 1
+            Interlocked.Increment(AddingFilesToRenamer)
             Start.AGState = Start.AudioGenieSate.AddingFilesToRenamer
         End If
         AddFiles = New AddFileArgs
