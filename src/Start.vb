@@ -26,8 +26,9 @@ Public Class Start
 
         AG.DisablePopupKey("AUDIOGENIE_KEY_PLACEHOLDER")
         Dim TheSettingsLastOpen As String = IO.Path.Combine(Application.StartupPath, "Settings\LastOpen.txt")
+        Dim TheFileStream As IO.FileStream = Nothing
         Try
-            Dim TheFileStream As New IO.FileStream(TheSettingsLastOpen, IO.FileMode.OpenOrCreate, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+            TheFileStream = New IO.FileStream(TheSettingsLastOpen, IO.FileMode.OpenOrCreate, IO.FileAccess.Read, IO.FileShare.ReadWrite)
             Dim ToRead As New IO.StreamReader(TheFileStream)
             ' The value was written by CheckIfUserExits with WriteLine(Boolean), so it reads
             ' "True" or "False".
@@ -35,8 +36,10 @@ Public Class Start
             ToRead.Close()
             TheFileStream.Close()
         Catch ex As Exception
-            ' A missing file or an unreadable first line falls back to the Renamer window.
+            ' A missing file or an unreadable first line falls back to the Renamer window. The
+            ' file is closed here too, so that the save on exit can delete it.
             LastFormOpenWasFormRenamer = True
+            If TheFileStream IsNot Nothing Then TheFileStream.Close()
         End Try
         If LastFormOpenWasFormRenamer Then
             FormRenamer.Show()
@@ -323,8 +326,9 @@ Public Class Start
         Dim Tapahtui As Boolean = False
 
         If UseDefaults = False Then
+            Dim TheFileStream As IO.FileStream = Nothing
             Try
-                Dim TheFileStream As New IO.FileStream(TheSettings, IO.FileMode.OpenOrCreate, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                TheFileStream = New IO.FileStream(TheSettings, IO.FileMode.OpenOrCreate, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                 Dim ToRead As New IO.StreamReader(TheFileStream)
                 If TheForm = WhichForm.FormRenamer Then
                     FormRenamer.CheckBox_CaseSelection.Checked = CBool(ToRead.ReadLine)
@@ -368,8 +372,10 @@ Public Class Start
                     MsgBox("Error loading settings!", MsgBoxStyle.Critical)
                 End If
                 ' Fields already read before the failure are then overwritten by the defaults
-                ' below, so a partly read file never mixes with defaults.
+                ' below, so a partly read file never mixes with defaults. The file is closed here
+                ' too, so that the next save can delete it.
                 Tapahtui = True
+                If TheFileStream IsNot Nothing Then TheFileStream.Close()
             End Try
         End If
 
