@@ -1,6 +1,66 @@
 Partial Class FormEditor
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents Lista As System.Windows.Forms.DataGridView
+    Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents Menu_File As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_File_Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Settings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Settings_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Settings_Load As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Settings_Default As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_SwitchTo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_SwitchTo_FileRenamer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Help As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Help_About As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox_EMPTY As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_ERROR As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_SAVEOK As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_SYNERR As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_SYNOK As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_USER As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_FOUND As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_NOTAG As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_READOK As System.Windows.Forms.PictureBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox_CaseSelection As System.Windows.Forms.CheckBox
+    Friend WithEvents Button_SaveTags As System.Windows.Forms.Button
+    Friend WithEvents Button_ReadTags As System.Windows.Forms.Button
+    Friend WithEvents Button_RemoveTags As System.Windows.Forms.Button
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Button_Search As System.Windows.Forms.Button
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox_Delimeter As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_StringToSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox_FilenameSyntax As System.Windows.Forms.TextBox
+    Friend WithEvents Label_FilenameSyntax As System.Windows.Forms.Label
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Button_AddFolder As System.Windows.Forms.Button
+    Friend WithEvents Button_AddFiles As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents Button_Preview As System.Windows.Forms.Button
+    Friend WithEvents CheckBox_ClearOtherFields As System.Windows.Forms.CheckBox
+    Friend WithEvents Menu_SwitchTo_FileRenamer_AndMove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_SwitchTo_FileRenamer_AndCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button_ReplaceTags As System.Windows.Forms.Button
+    Friend WithEvents Legend As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_Read As System.Windows.Forms.TabPage
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TabPage_Preview As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_SaveRepRem As System.Windows.Forms.TabPage
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TabPage_Search As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox_NOF As System.Windows.Forms.PictureBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents CheckBox_RestrictFileTypes As System.Windows.Forms.CheckBox
     Friend WithEvents TextBox_AcceptedFileTypes As System.Windows.Forms.TextBox
