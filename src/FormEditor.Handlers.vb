@@ -17,7 +17,7 @@ Partial Public Class FormEditor
 #Region "Handles"
 
     '
-    Private Sub FormEditor_Load(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormEditor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Load sizes
         Start.LoadSizes(Start.WhichForm.FormEditor)
@@ -31,7 +31,7 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Menu_File_Exit_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Menu_File_Exit.Click
+    Private Sub Menu_File_Exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_File_Exit.Click
 
         ' Close form
         Me.Close()
@@ -39,22 +39,22 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Menu_Settings_Save_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Menu_Settings_Save.Click
+    Private Sub Menu_Settings_Save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Settings_Save.Click
         Start.SaveSettings(Start.WhichForm.FormEditor)
     End Sub
 
     '
-    Private Sub Menu_Settings_Load_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Menu_Settings_Load.Click
+    Private Sub Menu_Settings_Load_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Settings_Load.Click
         Start.LoadSettings(False, Start.WhichForm.FormEditor, True)
     End Sub
 
     '
-    Private Sub Menu_Settings_Default_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Menu_Settings_Default.Click
+    Private Sub Menu_Settings_Default_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Settings_Default.Click
         Start.LoadSettings(True, Start.WhichForm.FormEditor, True)
     End Sub
 
     '
-    Private Sub Menu_SwitchTo_FileRenamer_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Menu_SwitchTo_FileRenamer.Click
+    Private Sub Menu_SwitchTo_FileRenamer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_SwitchTo_FileRenamer.Click
 
         ' Switch, do not move
         SwitchToRenamer(SwitchMode.SwitchOnly)
@@ -62,7 +62,7 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Menu_SwitchTo_FileRenamer_AndMove_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Menu_SwitchTo_FileRenamer_AndMove.Click
+    Private Sub Menu_SwitchTo_FileRenamer_AndMove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_SwitchTo_FileRenamer_AndMove.Click
 
         ' Switch, move
         SwitchToRenamer(SwitchMode.SwitchAndMove)
@@ -70,7 +70,7 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Menu_SwitchTo_FileRenamer_AndCopy_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Menu_SwitchTo_FileRenamer_AndCopy.Click
+    Private Sub Menu_SwitchTo_FileRenamer_AndCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_SwitchTo_FileRenamer_AndCopy.Click
 
         ' Switch, copy
         SwitchToRenamer(SwitchMode.SwitchAndCopy)
@@ -78,7 +78,7 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Menu_Help_About_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Menu_Help_About.Click
+    Private Sub Menu_Help_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Help_About.Click
 
         ' View the "about" box
         AboutBox.ShowDialog(Me)
@@ -86,7 +86,7 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Button_AddFiles_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_AddFiles.Click
+    Private Sub Button_AddFiles_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_AddFiles.Click
 
         ' SHOW THE DIALOG FOR REGULAR FILES
         ' [WHICH GRID ON THE UI TO ADD FILES TO] [MAIN GRID ON THE EDITOR FORM]
@@ -95,7 +95,7 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Button_AddFolder_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_AddFolder.Click
+    Private Sub Button_AddFolder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_AddFolder.Click
 
         ' SHOW FOLDER DIALOG AND FILL GRID
         ' [WHICH GRID ON THE UI TO ADD FILES TO] [MAIN GRID ON THE EDITOR FORM]
@@ -104,27 +104,27 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Button_ReadTags_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_ReadTags.Click
+    Private Sub Button_ReadTags_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ReadTags.Click
         StartProcessing(Start.AudioGenieSate.ReadingTags)
     End Sub
 
     '
-    Private Sub Button_SaveTags_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_SaveTags.Click
+    Private Sub Button_SaveTags_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_SaveTags.Click
         StartProcessing(Start.AudioGenieSate.SavingTags)
     End Sub
 
     '
-    Private Sub Button_ReplaceTags_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_ReplaceTags.Click
+    Private Sub Button_ReplaceTags_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ReplaceTags.Click
         StartProcessing(Start.AudioGenieSate.ReplacingTags)
     End Sub
 
     '
-    Private Sub Button_RemoveTags_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_RemoveTags.Click
+    Private Sub Button_RemoveTags_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_RemoveTags.Click
         StartProcessing(Start.AudioGenieSate.RemovingTags)
     End Sub
 
     '
-    Private Sub Button_Preview_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_Preview.Click
+    Private Sub Button_Preview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Preview.Click
 
         ' EXIT IF THERE'S A FILENAME SYNTAX ERROR
         If Label_FilenameSyntax.Text = "Syntax error!" Then
@@ -180,7 +180,7 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Button_Search_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_Search.Click
+    Private Sub Button_Search_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Search.Click
 
         ' DISABLE THE BUTTONS AND LET'S GO!
         ChangeButtonState(False, Buttons.AllButtons)
@@ -224,7 +224,7 @@ Partial Public Class FormEditor
     End Sub
 
     '
-    Private Sub Button_Replace_Click(ByVal Ssender As Object, ByVal e As System.EventArgs) Handles Button_Replace.Click
+    Private Sub Button_Replace_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Replace.Click
 
         ' DISABLE THE BUTTONS AND START
         ChangeButtonState(False, Buttons.AllButtons)
