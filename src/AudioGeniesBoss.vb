@@ -62,7 +62,7 @@ Module AudioGeniesBoss
                     Start.AGFiles(Start.AGWorkingWithFileNumb).NoErrors = False
                     ' This jumps past the Try to the shared counter and cancel handling, so a
                     ' skipped file still advances progress and can be cancelled.
-                    GoTo 157
+                    GoTo NextFile
                 End If
                 ' The file is analyzed first so that the field assignments and the save below
                 ' apply to this file.
@@ -79,7 +79,7 @@ Module AudioGeniesBoss
             Catch ex As Exception
                 Start.AGFiles(Start.AGWorkingWithFileNumb).NoErrors = False
             End Try
-157:
+NextFile:
             Start.AGWorkingWithFileNumb += 1
             If Start.Canceller = True Then
                 For i = Start.AGWorkingWithFileNumb To Start.AGTotalNumbOfFiles - 1
@@ -103,7 +103,7 @@ Module AudioGeniesBoss
                 If (fi.Attributes And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Or _
                         Not File.Exists(Start.AGFiles(Start.AGWorkingWithFileNumb).FullFilePath) Then
                     Start.AGFiles(Start.AGWorkingWithFileNumb).NoErrors = False
-                    GoTo 157
+                    GoTo NextFile
                 End If
                 ' Every tag type the component handles is stripped. A failure partway leaves some
                 ' tags removed and sets NoErrors to False.
@@ -116,7 +116,7 @@ Module AudioGeniesBoss
             Catch ex As Exception
                 Start.AGFiles(Start.AGWorkingWithFileNumb).NoErrors = False
             End Try
-157:
+NextFile:
             Start.AGWorkingWithFileNumb += 1
             If Start.Canceller = True Then
                 For i = Start.AGWorkingWithFileNumb To Start.AGTotalNumbOfFiles - 1
@@ -140,7 +140,7 @@ Module AudioGeniesBoss
                 If (fi.Attributes And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Or _
                         Not File.Exists(Start.AGFiles(Start.AGWorkingWithFileNumb).FullFilePath) Then
                     Start.AGFiles(Start.AGWorkingWithFileNumb).NoErrors = False
-                    GoTo 157
+                    GoTo NextFile
                 End If
                 Start.AG.ID3V2RemoveTagFromFile(Start.AGFiles(Start.AGWorkingWithFileNumb).FullFilePath)
                 Start.AG.ID3V1RemoveTagFromFile(Start.AGFiles(Start.AGWorkingWithFileNumb).FullFilePath)
@@ -162,7 +162,7 @@ Module AudioGeniesBoss
             Catch ex As Exception
                 Start.AGFiles(Start.AGWorkingWithFileNumb).NoErrors = False
             End Try
-157:
+NextFile:
             Start.AGWorkingWithFileNumb += 1
             If Start.Canceller = True Then
                 For i = Start.AGWorkingWithFileNumb To Start.AGTotalNumbOfFiles - 1
@@ -219,12 +219,12 @@ Module AudioGeniesBoss
                 ' The source and target paths are read once up front and reused for the checks,
                 ' the rename and the verification.
                 Dim fullFilePath As String = Start.AGFiles(Start.AGWorkingWithFileNumb).FullFilePath
-                Dim fullFilePath2 As String = Start.AGFiles(Start.AGWorkingWithFileNumb).FullFilePathNewForRenaming
+                Dim newFullFilePath As String = Start.AGFiles(Start.AGWorkingWithFileNumb).FullFilePathNewForRenaming
                 Dim fi As New FileInfo(fullFilePath)
                 If (fi.Attributes And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Or _
                         Not File.Exists(fullFilePath) Then
                     Start.AGFiles(Start.AGWorkingWithFileNumb).ResultForRenaming = Start.RenameResult.ERRORR
-                ElseIf File.Exists(fullFilePath2) And Not UCase(fullFilePath2) = UCase(fullFilePath) Then
+                ElseIf File.Exists(newFullFilePath) And Not UCase(newFullFilePath) = UCase(fullFilePath) Then
                     Start.AGFiles(Start.AGWorkingWithFileNumb).ResultForRenaming = Start.RenameResult.EXISTS
                 ElseIf Start.AGFiles(Start.AGWorkingWithFileNumb).NoNewNameForRenaming Then
                     Start.AGFiles(Start.AGWorkingWithFileNumb).ResultForRenaming = Start.RenameResult.EMPTY
@@ -232,11 +232,11 @@ Module AudioGeniesBoss
                     Try
                         ' This is the Visual Basic Rename function. Its exceptions are caught
                         ' here, so a failed rename gives ERRORR rather than clearing NoErrors.
-                        Rename(fullFilePath, fullFilePath2)
+                        Rename(fullFilePath, newFullFilePath)
                         ' Success means the new path exists and the old one is gone. For a
                         ' case-only rename both names resolve to the same file, so only the new
                         ' one's existence is checked.
-                        If (File.Exists(fullFilePath2) And Not File.Exists(fullFilePath)) Or (UCase(fullFilePath2) = UCase(fullFilePath) And File.Exists(fullFilePath2)) Then
+                        If (File.Exists(newFullFilePath) And Not File.Exists(fullFilePath)) Or (UCase(newFullFilePath) = UCase(fullFilePath) And File.Exists(newFullFilePath)) Then
                             Start.AGFiles(Start.AGWorkingWithFileNumb).ResultForRenaming = Start.RenameResult.RENAMED
                         Else
                             Start.AGFiles(Start.AGWorkingWithFileNumb).ResultForRenaming = Start.RenameResult.ERRORR
