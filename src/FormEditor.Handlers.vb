@@ -705,47 +705,47 @@ Partial Public Class FormEditor
         ' MONTAKO counts delimiter occurrences, so the search text splits into MONTAKO + 1 pieces.
         ' "abc;xyz" with ";" gives 1, with pieces "abc" and "xyz".
         Dim DELIMETER As String
-        Dim TAHAN As String
-        Dim TMPSTR1 As Integer
-        Dim TMPCHAR As String
-        Dim MYÖS As Integer
-        Dim STIRIS As Integer
+        Dim PIECE As String
+        Dim TMPPOS As Integer
+        Dim TAGTEXT As String
+        Dim CELLNO As Integer
+        Dim PIECENO As Integer
 
         ' ASETA DELIMETER
         DELIMETER = TextBox_Delimeter.Text
 
         ' LASKE KUINKA MONTA DELIMETERIA LÖYTYY TEKSTISTÄ
-        For TMPSTR1 = 1 To Len(TextBox_StringToSearch.Text) - Len(DELIMETER) + 1
+        For TMPPOS = 1 To Len(TextBox_StringToSearch.Text) - Len(DELIMETER) + 1
 
             ' JOS LÖYTYY, LISÄÄ
             ' An empty delimiter is never counted, so the whole search text is one piece. A match is
             ' skipped over, as Split does, so the count never runs past the pieces.
-            If Len(DELIMETER) > 0 And Mid(TextBox_StringToSearch.Text, TMPSTR1, Len(DELIMETER)) = DELIMETER Then MONTAKO = MONTAKO + 1 : TMPSTR1 = TMPSTR1 + Len(DELIMETER) - 1
+            If Len(DELIMETER) > 0 And Mid(TextBox_StringToSearch.Text, TMPPOS, Len(DELIMETER)) = DELIMETER Then MONTAKO = MONTAKO + 1 : TMPPOS = TMPPOS + Len(DELIMETER) - 1
         Next
 
         ' TARKISTA TAGIT
-        For MYÖS = 2 To 7
+        For CELLNO = 2 To 7
             ' Only the text tags in cells 2 to 7 are searched. Track and total tracks in cells 8
             ' and 9 are not.
-            TMPCHAR = Rivi.Cells(MYÖS).Value
-            For STIRIS = 0 To MONTAKO
+            TAGTEXT = Rivi.Cells(CELLNO).Value
+            For PIECENO = 0 To MONTAKO
                 If MONTAKO = 0 Then
-                    TAHAN = TextBox_StringToSearch.Text
+                    PIECE = TextBox_StringToSearch.Text
                 Else
-                    TAHAN = Split(TextBox_StringToSearch.Text, DELIMETER)(STIRIS)
+                    PIECE = Split(TextBox_StringToSearch.Text, DELIMETER)(PIECENO)
                 End If
                 ' Empty pieces, such as one left by a trailing delimiter, are skipped.
-                If Not TAHAN = "" Then
+                If Not PIECE = "" Then
                     ' OmaLike treats ?, # and * in a piece as pattern characters and brackets as
                     ' literals. The first match ends the row as FOUND.
-                    If OmaLike(TMPCHAR, "*" & TAHAN & "*") Then
+                    If OmaLike(TAGTEXT, "*" & PIECE & "*") Then
                         Rivi.Cells(0).Style.BackColor = PictureBox_FOUND.BackColor 'löytyy
                         Rivi.Cells(0).Value = "FOUND" 'löytyy
                         Exit Sub
                     End If
                 End If
-            Next STIRIS
-        Next MYÖS
+            Next PIECENO
+        Next CELLNO
 
         'EI LÖYDY
         Rivi.Cells(0).Style.BackColor = PictureBox_NOF.BackColor 'ei löydy
