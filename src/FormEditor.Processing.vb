@@ -52,20 +52,20 @@ Partial Public Class FormEditor
             i += 1
         Next row
 
-        Dim ThreadSomeSub As System.Threading.Thread = Nothing
+        Dim WorkerThread As System.Threading.Thread = Nothing
         Select Case WhichProcess
             Case Start.AudioGenieSate.ReadingTags
-                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGReadTags)
+                WorkerThread = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGReadTags)
             Case Start.AudioGenieSate.SavingTags
-                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGSaveTags)
+                WorkerThread = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGSaveTags)
             Case Start.AudioGenieSate.ReplacingTags
-                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGReplaceTags)
+                WorkerThread = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGReplaceTags)
             Case Start.AudioGenieSate.RemovingTags
-                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGRemoveTags)
+                WorkerThread = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGRemoveTags)
         End Select
-        ThreadSomeSub.Priority = Threading.ThreadPriority.Lowest
-        ThreadSomeSub.IsBackground = True
-        ThreadSomeSub.Start()
+        WorkerThread.Priority = Threading.ThreadPriority.Lowest
+        WorkerThread.IsBackground = True
+        WorkerThread.Start()
 
     End Sub
 
@@ -204,9 +204,9 @@ Partial Public Class FormEditor
     End Sub
 
     Private Sub OpenSourceFolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenSourceFolderToolStripMenuItem.Click
-        Dim tempstr As String = System.IO.Path.Combine(Lista.SelectedRows(0).Cells(10).Value, Lista.SelectedRows(0).Cells(1).Value)
+        Dim SelectedFile As String = System.IO.Path.Combine(Lista.SelectedRows(0).Cells(10).Value, Lista.SelectedRows(0).Cells(1).Value)
         ' explorer /select opens the folder with the file highlighted.
-        Shell("explorer /select, """ & tempstr & """", AppWinStyle.NormalFocus)
+        Shell("explorer /select, """ & SelectedFile & """", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub Menu_Help_Manual_Click(sender As Object, e As EventArgs) Handles Menu_Help_Manual.Click

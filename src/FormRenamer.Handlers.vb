@@ -540,8 +540,7 @@ Partial Public Class FormRenamer
     'Other
     Private Sub SwitchToTagEditor(ByVal SwitchMode As SwitchMode)
 
-        ' Nothing compared with an Integer is 0, so this tests for an empty selection.
-        If Lista.SelectedRows.Count = Nothing Or SwitchMode = SwitchMode.SwitchOnly Then
+        If Lista.SelectedRows.Count = 0 Or SwitchMode = SwitchMode.SwitchOnly Then
 
             'If not files selected at all or SwitchMode is set to switch only
             'Then show tag editor not sending any files to it
@@ -555,7 +554,7 @@ Partial Public Class FormRenamer
 
             'Convert selected rows list to an array
             Dim CurrentRow As DataGridViewRow
-            Dim TempInt As Integer = Nothing
+            Dim TempInt As Integer = 0
             Dim FileList() As Object = Nothing
             Dim CurrentFilename As String
             For Each CurrentRow In Lista.SelectedRows
@@ -591,17 +590,17 @@ Partial Public Class FormRenamer
 
     End Sub
 
-#Region "Ειδικά για το Ρενάμερ"
+#Region "Renamer specific"
     Private Sub Lista_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles Lista.DragDrop
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
             'Handle the drop, convert the data into a list of file paths (strings) ...
-            Dim ProbermVariable() As Object = e.Data.GetData(DataFormats.FileDrop)
+            Dim DroppedItems() As Object = e.Data.GetData(DataFormats.FileDrop)
 
             Dim NewFileList As New AddFiles
 
-            NewFileList.AddItems(ProbermVariable, Lista, AddFiles.Target.Renamer)
+            NewFileList.AddItems(DroppedItems, Lista, AddFiles.Target.Renamer)
 
         End If
 

@@ -163,18 +163,18 @@ Partial Public Class FormRenamer
         End If
 
 
-        Dim ThreadSomeSub As System.Threading.Thread = Nothing
+        Dim WorkerThread As System.Threading.Thread = Nothing
         Select Case WhichProcess
             Case Start.AudioGenieSate.PreviewingFilenames
-                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGPreviewFilenames)
+                WorkerThread = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGPreviewFilenames)
             Case Start.AudioGenieSate.RenamingFilenames
-                ThreadSomeSub = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGRenameFilenames)
+                WorkerThread = New System.Threading.Thread(AddressOf AudioGeniesBoss.AGRenameFilenames)
         End Select
         ' A background thread does not keep the process alive when the window closes. The lowest
         ' priority keeps the UI responsive during long runs.
-        ThreadSomeSub.Priority = Threading.ThreadPriority.Lowest
-        ThreadSomeSub.IsBackground = True
-        ThreadSomeSub.Start()
+        WorkerThread.Priority = Threading.ThreadPriority.Lowest
+        WorkerThread.IsBackground = True
+        WorkerThread.Start()
 
     End Sub
 
@@ -437,10 +437,10 @@ Partial Public Class FormRenamer
     End Sub
 
     Private Sub OpenSourceFolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenSourceFolderToolStripMenuItem.Click
-        Dim tempstr As String = System.IO.Path.Combine(Lista.SelectedRows(0).Cells(1).Value, Lista.SelectedRows(0).Cells(2).Value) & Lista.SelectedRows(0).Cells(3).Value
+        Dim SelectedFile As String = System.IO.Path.Combine(Lista.SelectedRows(0).Cells(1).Value, Lista.SelectedRows(0).Cells(2).Value) & Lista.SelectedRows(0).Cells(3).Value
         ' explorer /select opens the folder with the file highlighted. The quotes keep paths with
         ' spaces together.
-        Shell("explorer /select, """ & tempstr & """", AppWinStyle.NormalFocus)
+        Shell("explorer /select, """ & SelectedFile & """", AppWinStyle.NormalFocus)
     End Sub
 #End Region
 
