@@ -98,11 +98,11 @@ Module GlobalThings
     ''' </summary>
     Public Sub OpenManual()
         Try
-            Dim TheFileExe As String = System.IO.Path.Combine(Application.StartupPath, "Manual.pdf")
+            Dim ManualFile As String = System.IO.Path.Combine(Application.StartupPath, "Manual.pdf")
             If Environment.OSVersion.Platform = PlatformID.Unix Then
-                Process.Start("xdg-open", """" & TheFileExe & """")
+                Process.Start("xdg-open", """" & ManualFile & """")
             Else
-                Process.Start(TheFileExe)
+                Process.Start(ManualFile)
             End If
         Catch ex As Exception
             Beep()
@@ -363,14 +363,14 @@ Module GlobalThings
     End Function
 
     Public Function RemoveGroupTag(ByVal Text As String, ByVal MaxLenght As String) As String
-        Dim NewText As String = Text, ReturnString As String, GroupTagLen As Integer, i As Integer
-        ReturnString = ""
+        Dim NewText As String = Text, DigitsPattern As String, GroupTagLen As Integer, i As Integer
+        DigitsPattern = ""
         For i = 1 To Len(MaxLenght)
-            ReturnString = ReturnString & "#"
+            DigitsPattern = DigitsPattern & "#"
         Next
         ' MaxLenght must be all digits, since it is matched against as many "#" as it has
         ' characters; text no longer than that number is returned unchanged.
-        If MaxLenght Like ReturnString AndAlso NewText.Length > Val(MaxLenght) Then
+        If MaxLenght Like DigitsPattern AndAlso NewText.Length > Val(MaxLenght) Then
             i = 0
             NewText = StrReverse(NewText)
             For i = 1 To Len(NewText) - 2
@@ -407,7 +407,7 @@ Module GlobalThings
     Public Function RemoveUnAllowedCharacters(ByRef FileName As String) As String
         Dim FinalFileName As String = "", ch As String
         ' Replace most file- and path-illegal characters with a space
-        For i As Int16 = 1 To CShort(Len(FileName))
+        For i As Integer = 1 To Len(FileName)
             ch = Mid(FileName, i, 1)
             Select Case ch
                 Case "\"
