@@ -111,7 +111,7 @@ Module GlobalThings
 
 #End Region
 
-#Region "Import from FreeDB/Cddb"
+#Region "Filename syntax, tracks and time"
 
     ''' <summary>
     ''' Tells a filename syntax in plain words, as the Filename Syntax label of both windows shows it,
@@ -688,14 +688,14 @@ Module GlobalThings
         If My.Computer.Clipboard.ContainsText = True Then
 
             Dim myRows As New List(Of String())
-            Dim myPlayImport As String = My.Computer.Clipboard.GetText
-            Dim myNewPlayLines() As String = Split(myPlayImport, vbCrLf)
+            Dim myClipText As String = My.Computer.Clipboard.GetText
+            Dim myClipLines() As String = Split(myClipText, vbCrLf)
             Dim myCellCount As Integer
-            For i = 0 To myNewPlayLines.Length - 1
-                Dim mySelRow() As String = Split(myNewPlayLines(i), vbTab)
+            For i = 0 To myClipLines.Length - 1
+                Dim mySelRow() As String = Split(myClipLines(i), vbTab)
                 ' A blank last line, the one after a trailing CRLF, is skipped; a blank line before
                 ' it is an empty value. Lines split only on CRLF, so LF-only text stays one row.
-                If mySelRow.Length <= 1 And Trim(mySelRow(0)) = "" And i = myNewPlayLines.Length - 1 Then Continue For
+                If mySelRow.Length <= 1 And Trim(mySelRow(0)) = "" And i = myClipLines.Length - 1 Then Continue For
                 If i = 0 Then
                     myCellCount = mySelRow.Length
                 Else
