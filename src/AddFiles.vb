@@ -196,7 +196,7 @@ Public Class AddFiles
     End Sub
 
     Public Sub AddItems(ByVal Items As Object(), ByVal DataGridView As DataGridView, ByVal Target As Target)
-        Dim AddFiles As AddFileArgs
+        Dim Args As AddFileArgs
         Dim T As Thread
         ' Buttons on both forms are disabled whichever list is targeted. Any failure in doing
         ' so is ignored.
@@ -233,13 +233,13 @@ Public Class AddFiles
             Interlocked.Increment(AddingFilesToRenamer)
             Start.AGState = Start.AudioGenieSate.AddingFilesToRenamer
         End If
-        AddFiles = New AddFileArgs
-        AddFiles.Target = Target
-        AddFiles.Items = Items
-        AddFiles.DataGridView = DataGridView
-        AddFiles.StartDelegate = New StartAddItemsDelegate(AddressOf FilesAndFolders)
-        AddFiles.EndDelegate = New EndAddItemsDelegate(AddressOf Done)
-        T = New Thread(AddressOf AddFiles.StartAdding)
+        Args = New AddFileArgs
+        Args.Target = Target
+        Args.Items = Items
+        Args.DataGridView = DataGridView
+        Args.StartDelegate = New StartAddItemsDelegate(AddressOf FilesAndFolders)
+        Args.EndDelegate = New EndAddItemsDelegate(AddressOf Done)
+        T = New Thread(AddressOf Args.StartAdding)
         ' ThreadCount is used only to give each worker a distinct name.
         ThreadCount += 1
         T.Name = "Thread " & ThreadCount
