@@ -706,7 +706,6 @@ Partial Public Class FormEditor
         ' "abc;xyz" with ";" gives 1, with pieces "abc" and "xyz".
         Dim DELIMETER As String
         Dim PIECE As String
-        Dim TMPPOS As Integer
         Dim TAGTEXT As String
         Dim CELLNO As Integer
         Dim PIECENO As Integer
@@ -715,13 +714,9 @@ Partial Public Class FormEditor
         DELIMETER = TextBox_Delimeter.Text
 
         ' LASKE KUINKA MONTA DELIMETERIA LÖYTYY TEKSTISTÄ
-        For TMPPOS = 1 To Len(TextBox_StringToSearch.Text) - Len(DELIMETER) + 1
-
-            ' JOS LÖYTYY, LISÄÄ
-            ' An empty delimiter is never counted, so the whole search text is one piece. A match is
-            ' skipped over, as Split does, so the count never runs past the pieces.
-            If Len(DELIMETER) > 0 And Mid(TextBox_StringToSearch.Text, TMPPOS, Len(DELIMETER)) = DELIMETER Then MONTAKO = MONTAKO + 1 : TMPPOS = TMPPOS + Len(DELIMETER) - 1
-        Next
+        ' Split gives the pieces that are searched below, so they are counted the same way: an
+        ' empty delimiter leaves one piece, and ";;" in ";;;" cuts once.
+        MONTAKO = UBound(Split(TextBox_StringToSearch.Text, DELIMETER))
 
         ' TARKISTA TAGIT
         For CELLNO = 2 To 7
