@@ -101,39 +101,37 @@ Public Class AddFiles
         Else
             For Each CurrectFileType As String In AllowedFileTypes
                 i = i + 1
-                If CurrectFileType <> "" Then
-                    ' The match ignores case and the leading dot is optional, so "mp3" and
-                    ' ".MP3" both accept "song.Mp3". Empty entries, such as the one after a
-                    ' trailing ";", are dropped by the split.
-                    If UCase(Path.GetExtension(FilePath)) = IIf(Left(CurrectFileType, 1) = ".", "", ".") & UCase(CurrectFileType) Then
+                ' The match ignores case and the leading dot is optional, so "mp3" and
+                ' ".MP3" both accept "song.Mp3". Empty entries, such as the one after a
+                ' trailing ";", were dropped by the split, so every entry here has text.
+                If UCase(Path.GetExtension(FilePath)) = IIf(Left(CurrectFileType, 1) = ".", "", ".") & UCase(CurrectFileType) Then
+                    If Target = Target.Editor Then
+                        FilesAddedEditor = FilesAddedEditor + 1
+                        FilesSearchedEditor = FilesSearchedEditor + 1
+                    ElseIf Target = Target.Renamer Then
+                        FilesAddedRenamer = FilesAddedRenamer + 1
+                        FilesSearchedRenamer = FilesSearchedRenamer + 1
+                    End If
+                    If Target = Target.Renamer Then
+                        With DataGridView
+                            .Rows.Add("", Path.GetDirectoryName(FilePath), Path.GetFileNameWithoutExtension(FilePath), Path.GetExtension(FilePath))
+                        End With
+                        Exit For
+                    ElseIf Target = Target.Editor Then
+                        With DataGridView
+                            .Rows.Add("", Path.GetFileName(FilePath), "", "", "", "", "", "", "", "", Path.GetDirectoryName(FilePath))
+                        End With
+                        Exit For
+                    End If
+                    Exit For
+                Else
+                    ' A non-matching file counts as searched only when this is the last
+                    ' entry in the list.
+                    If i = AllowedFileTypes.Length Then
                         If Target = Target.Editor Then
-                            FilesAddedEditor = FilesAddedEditor + 1
                             FilesSearchedEditor = FilesSearchedEditor + 1
                         ElseIf Target = Target.Renamer Then
-                            FilesAddedRenamer = FilesAddedRenamer + 1
                             FilesSearchedRenamer = FilesSearchedRenamer + 1
-                        End If
-                        If Target = Target.Renamer Then
-                            With DataGridView
-                                .Rows.Add("", Path.GetDirectoryName(FilePath), Path.GetFileNameWithoutExtension(FilePath), Path.GetExtension(FilePath))
-                            End With
-                            Exit For
-                        ElseIf Target = Target.Editor Then
-                            With DataGridView
-                                .Rows.Add("", Path.GetFileName(FilePath), "", "", "", "", "", "", "", "", Path.GetDirectoryName(FilePath))
-                            End With
-                            Exit For
-                        End If
-                        Exit For
-                    Else
-                        ' A non-matching file counts as searched only when this is the last
-                        ' entry in the list.
-                        If i = AllowedFileTypes.Length Then
-                            If Target = Target.Editor Then
-                                FilesSearchedEditor = FilesSearchedEditor + 1
-                            ElseIf Target = Target.Renamer Then
-                                FilesSearchedRenamer = FilesSearchedRenamer + 1
-                            End If
                         End If
                     End If
                 End If
